@@ -1,0 +1,63 @@
+''' <summary>
+''' The program itself, started in network namespaces of its own: ntA holds the lone adapter vA,
+''' whose peer vB in ntB pings it, and ntC holds only loopback.
+''' </summary>
+Public Class ProgramTests
+
+    Shared Sub New()
+        Sh("for ns in ntA ntB ntC; do ip netns del \$ns 2>/dev/null; ip netns add \$ns; ip -n \$ns link set lo up; done; " & _
+           "ip -n ntA link add vA type veth peer name vB netns ntB; " & _
+           "ip -n ntA addr add 10.213.0.1/24 dev vA; ip -n ntA link set vA up; " & _
+           "ip -n ntB addr add 10.213.0.2/24 dev vB; ip -n ntB link set vB up")
+    End Sub
+
+    Private Const Packets As Integer = 300
+
+    Private Shared Sub PingTheAdapter()
+        Sh("ip netns exec ntB ping -q -c " & Packets & " -i 0.01 -s 1400 10.213.0.1")
+    End Sub
+
+    <Fact>
+    Public Sub SpeedAndDataFollowTheTrafficOfTheLoneAdapter()
+        Dim child = StartInNamespace("ntA", NewAppData())
+        Try
+            Dim ping = Process.Start("ip", "netns exec ntB ping -q -c " & Packets & " -i 0.01 -s 1400 10.213.0.1")
+            Assert.NotEqual("", WaitForWindow("^[0-9]+ Kb$"))
+            Assert.NotEqual("", WaitForWindow("^[0-9]+\.[0-9][0-9] Kb$"))
+            ping.WaitForExit()
+        Finally
+            child.Kill()
+            child.WaitForExit()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExitAddsTheSessionBytesToTheStoredTotals()
+        Dim folder = NewAppData()
+        Dim data = IO.Path.Combine(folder, "ntdata.nft")
+        IO.File.WriteAllText(data, "1572864%%2359296")
+        Dim child = StartInNamespace("ntA", folder)
+        PingTheAdapter()
+        Threading.Thread.Sleep(2000)
+        ClickOptions(WaitForWindow("^Net Traffic$"), 146)
+        Assert.True(child.WaitForExit(10000))
+
+        Dim totals = IO.File.ReadAllText(data).Split({"%%"}, StringSplitOptions.None)
+        Assert.InRange(CLng(totals(0)), 1572864 + Packets * 1400, 1572864 + Packets * 2000)
+        Assert.InRange(CLng(totals(1)), 2359296 + Packets * 1400, 2359296 + Packets * 2000)
+    End Sub
+
+    <Fact>
+    Public Sub WithNoConnectionTheClockStandsStill()
+        Dim child = StartInNamespace("ntC", NewAppData())
+        Try
+            Threading.Thread.Sleep(3000)
+            Assert.NotEqual("", WaitForWindow("^00:00:00$", 1))
+            Assert.Equal("", WaitForWindow("^00:00:0[1-9]$", 1))
+        Finally
+            child.Kill()
+            child.WaitForExit()
+        End Try
+    End Sub
+
+End Class
