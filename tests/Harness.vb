@@ -75,9 +75,9 @@ Public Module Harness
         Return Sh("timeout " & seconds & " xdotool search --sync --onlyvisible --name '" & name & "' | head -1")
     End Function
 
-    ''' <summary>Clicks Options, then the item at the given height in the window.</summary>
-    Public Sub ClickOptions(ByVal window As String, ByVal itemY As Integer)
-        Sh("xdotool mousemove --window " & window & " 44 12 click 1 sleep 1 mousemove --window " & window & " 74 " & itemY & " click 1")
+    ''' <summary>Clicks Options, then Exit, in the window.</summary>
+    Public Sub ClickExit(ByVal window As String)
+        Sh("xdotool mousemove --window " & window & " 44 12 click 1 sleep 1 mousemove --window " & window & " 74 146 click 1")
     End Sub
 
 End Module

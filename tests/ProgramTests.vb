@@ -13,15 +13,15 @@ Public Class ProgramTests
 
     Private Const Packets As Integer = 300
 
-    Private Shared Sub PingTheAdapter()
-        Sh("ip netns exec ntB ping -q -c " & Packets & " -i 0.01 -s 1400 10.213.0.1")
-    End Sub
+    Private Shared Function PingTheAdapter() As Process
+        Return Process.Start("ip", "netns exec ntB ping -q -c " & Packets & " -i 0.01 -s 1400 10.213.0.1")
+    End Function
 
     <Fact>
     Public Sub SpeedAndDataFollowTheTrafficOfTheLoneAdapter()
         Dim child = StartInNamespace("ntA", NewAppData())
         Try
-            Dim ping = Process.Start("ip", "netns exec ntB ping -q -c " & Packets & " -i 0.01 -s 1400 10.213.0.1")
+            Dim ping = PingTheAdapter()
             Assert.NotEqual("", WaitForWindow("^[0-9]+ Kb$"))
             Assert.NotEqual("", WaitForWindow("^[0-9]+\.[0-9][0-9] Kb$"))
             ping.WaitForExit()
@@ -37,9 +37,9 @@ Public Class ProgramTests
         Dim data = IO.Path.Combine(folder, "ntdata.nft")
         IO.File.WriteAllText(data, "1572864%%2359296")
         Dim child = StartInNamespace("ntA", folder)
-        PingTheAdapter()
+        PingTheAdapter().WaitForExit()
         Threading.Thread.Sleep(2000)
-        ClickOptions(WaitForWindow("^Net Traffic$"), 146)
+        ClickExit(WaitForWindow("^Net Traffic$"))
         Assert.True(child.WaitForExit(10000))
 
         Dim totals = IO.File.ReadAllText(data).Split({"%%"}, StringSplitOptions.None)
