@@ -119,7 +119,7 @@ Public Class FormTests
         Dim log = IO.Path.Combine(NewAppData(), "calls.log")
         Environment.SetEnvironmentVariable("STUBS_LOG", log)
         item(Open()).PerformClick()
-        Pump(5, Function() IO.File.Exists(log))
+        Pump(5, Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).EndsWith(vbLf))
         Return IO.File.ReadAllText(log)
     End Function
 
