@@ -129,11 +129,14 @@ Public Class mainForm
            
             Dim textr As New IO.StreamReader(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\ntdata.nft")
             txt = textr.ReadLine()
-            ' The line is split at the first "%%". If the marker is missing or the file cannot be
-            ' read, Mid throws and the Catch ends the application.
+            ' The line is split at the first "%%". A line without the marker, such as the empty
+            ' file of an interrupted save, leaves both totals at 0 until the exit rewrites the
+            ' file. If the file cannot be read, the Catch ends the application.
             w = InStr(txt, "%%")
-            Label7.Text = Mid(txt, 1, w - 1)
-            Label8.Text = Mid(txt, w + 2, Len(txt))
+            If w > 0 Then
+                Label7.Text = Mid(txt, 1, w - 1)
+                Label8.Text = Mid(txt, w + 2, Len(txt))
+            End If
             textr.Close()
 
         Catch ex As Exception

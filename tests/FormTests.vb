@@ -58,12 +58,13 @@ Public Class FormTests
     End Sub
 
     ' Same units add up; other units, or a sum of 1024 or more, are reformatted from the bytes;
-    ' a zero total leaves the labels as they are.
+    ' a zero total, or an empty file, leaves the labels as they are.
     <Theory>
     <InlineData("1572864%%2359296", "1.50 Mb", "2.25 Mb", "3.75 Mb")>
     <InlineData("1572864%%2048", "1.50 Mb", "2.00 Kb", "1.50 Mb")>
     <InlineData("614400%%512000", "600.00 Kb", "500.00 Kb", "1.07 Mb")>
     <InlineData("0%%5000", "0.00", "0.00", "0.00")>
+    <InlineData("", "0.00", "0.00", "0.00")>
     Public Sub StoredTotalsShowInDUAndSum(ByVal data As String, ByVal d As String, ByVal u As String, ByVal sum As String)
         IO.File.WriteAllText(IO.Path.Combine(NewAppData(), "ntdata.nft"), data)
         Dim form = Open()
