@@ -438,7 +438,7 @@ Public Class mainForm
         LoadNicComboBox()
 
         Me.Invoke(New MethodInvoker(Sub()
-                                        If NICComboBox.SelectedIndex > -1 Then
+                                        If NICComboBox.SelectedIndex > -1 AndAlso DirectCast(NICComboBox.SelectedItem, NetworkInterface).GetIPProperties.UnicastAddresses.Count > 0 Then
                                             Dim localIp As String = DirectCast(NICComboBox.SelectedItem, NetworkInterface).GetIPProperties.UnicastAddresses(0).Address.ToString
                                         End If
                                     End Sub))

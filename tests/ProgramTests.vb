@@ -1,12 +1,12 @@
 ''' <summary>
 ''' The program itself, started in network namespaces of its own: ntA holds the lone adapter vA,
-''' whose peer vB in ntB pings it, and ntC holds only loopback.
+''' whose peer vB in ntB pings it, ntC holds only loopback, and ntD the lone adapter vD, down.
 ''' </summary>
 Public Class ProgramTests
 
     Shared Sub New()
-        Sh("for ns in ntA ntB ntC; do ip netns del \$ns 2>/dev/null; ip netns add \$ns; ip -n \$ns link set lo up; done; " & _
-           "ip -n ntA link add vA type veth peer name vB netns ntB; " & _
+        Sh("for ns in ntA ntB ntC ntD; do ip netns del \$ns 2>/dev/null; ip netns add \$ns; ip -n \$ns link set lo up; done; " & _
+           "ip -n ntA link add vA type veth peer name vB netns ntB; ip -n ntD link add vD type veth peer name vE netns ntB; " & _
            "ip -n ntA addr add 10.213.0.1/24 dev vA; ip -n ntA link set vA up; " & _
            "ip -n ntB addr add 10.213.0.2/24 dev vB; ip -n ntB link set vB up")
     End Sub
@@ -45,6 +45,19 @@ Public Class ProgramTests
         Dim totals = IO.File.ReadAllText(data).Split({"%%"}, StringSplitOptions.None)
         Assert.InRange(CLng(totals(0)), 1572864 + Packets * 1400, 1572864 + Packets * 2000)
         Assert.InRange(CLng(totals(1)), 2359296 + Packets * 1400, 2359296 + Packets * 2000)
+    End Sub
+
+    <Fact>
+    Public Sub TheProgramRunsOnWhenTheAdapterLosesItsLastAddress()
+        Sh("ip -n ntD addr add 10.213.1.1/24 dev vD")
+        Dim child = StartInNamespace("ntD", NewAppData())
+        Try
+            Sh("ip -n ntD addr del 10.213.1.1/24 dev vD")
+            Assert.False(child.WaitForExit(3000))
+        Finally
+            If Not child.HasExited Then child.Kill()
+            child.WaitForExit()
+        End Try
     End Sub
 
     <Fact>
