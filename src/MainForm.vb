@@ -480,9 +480,9 @@ Public Class mainForm
 
     Private Sub RunAtStartupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunAtStartupToolStripMenuItem.Click
         Dim reg As RegistryKey
-        ' The key is under HKEY_LOCAL_MACHINE, so opening it for write requires administrator
-        ' rights. Without them, the call fails and the click handler has no error handling.
-        reg = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+        ' The key is under HKEY_CURRENT_USER, which an ordinary user may write without
+        ' administrator rights.
+        reg = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
         reg.SetValue("NetTraffic.exe", Application.ExecutablePath)
         reg.Close()
     End Sub

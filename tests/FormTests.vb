@@ -108,11 +108,11 @@ Public Class FormTests
 
     <Fact>
     Public Sub RunAtStartupWritesTheProgramUnderTheRunKey()
-        Dim run = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+        Dim run = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
         run.DeleteValue("NetTraffic.exe", False)
         NewAppData()
         Open().RunAtStartupToolStripMenuItem.PerformClick()
-        Assert.Equal(Application.ExecutablePath, Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run").GetValue("NetTraffic.exe"))
+        Assert.Equal(Application.ExecutablePath, Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run").GetValue("NetTraffic.exe"))
     End Sub
 
     ''' <summary>Clicks the item and returns what the stand-in it starts records.</summary>
