@@ -344,13 +344,15 @@ Public Class mainForm
             ' baseline. Without this, the first delta would subtract one adapter's counters from
             ' another's.
             If InitNicStats Then
-                ' A negative delta means a counter went backwards. The tick returns before the
-                ' baseline is updated.
+                ' A negative delta means a counter went backwards. The baseline is set to the
+                ' current counters and the tick returns.
                 If Upload < 0 Or Download < 0 Then
 
                     'The connection was probably lost, so lets reset. 
                     DownloadLabel.Text = "0 B"
                     UploadLabel.Text = "0 B"
+                    Uploaded = NicStat.BytesSent
+                    Downloaded = NicStat.BytesReceived
                     Exit Sub
                 End If
 
