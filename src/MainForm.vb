@@ -73,7 +73,7 @@ Public Class mainForm
     ''' Mb" give "3.75 Mb". If the units differ, or the sum reaches 1024, such as "600.00 Kb" and
     ''' "500.00 Kb", the label is reformatted from the raw byte totals in Label7 and Label8.
     ''' </summary>
-    Private Sub suvl()
+    Private Sub ShowSumOfStoredTotals()
         Dim a As String
         Dim b As String
         a = InStr(Label9.Text, " ")
@@ -185,7 +185,7 @@ Public Class mainForm
 
             Label9.Text = BytesConverter(Label7.Text)
             Label10.Text = BytesConverter(Label8.Text)
-            suvl()
+            ShowSumOfStoredTotals()
         End If
         
 
