@@ -218,7 +218,7 @@ Public Class mainForm
             NICComboBox.Items.Clear()
 
 
-            For Each nic As NetworkInterface In NetworkBW.GetNetInteface
+            For Each nic As NetworkInterface In NetworkBW.GetNetInterfaces
                 NICComboBox.Items.Add(nic)
             Next
             ' Clearing the list drops the selection, so the adapter is reselected by the name
@@ -463,7 +463,7 @@ Public Class mainForm
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        NICComboBox.DataSource = NetworkBW.GetNetInteface
+        NICComboBox.DataSource = NetworkBW.GetNetInterfaces
 
     End Sub
 

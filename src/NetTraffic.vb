@@ -6,7 +6,7 @@ Public Class NetTraffic
     ''' The machine's network interfaces of the types that mainForm lists as valid (Ethernet, Ppp,
     ''' Wireless80211), so loopback and tunnels are not offered.
     ''' </summary>
-    Public Function GetNetInteface() As NetworkInterface()
+    Public Function GetNetInterfaces() As NetworkInterface()
         Dim validNicTypes As NetworkInterfaceType() = {NetworkInterfaceType.Ethernet, _
                                                        NetworkInterfaceType.Ppp, _
                                                        NetworkInterfaceType.Wireless80211}

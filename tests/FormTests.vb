@@ -16,10 +16,10 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub AdapterListOffersGetNetIntefaceByNameAndReselectsTheLastChoice()
+    Public Sub AdapterListOffersGetNetInterfacesByNameAndReselectsTheLastChoice()
         NewAppData()
         Dim form = Open()
-        Dim names = (From nic In New NetTraffic().GetNetInteface() Select nic.Name).ToList()
+        Dim names = (From nic In New NetTraffic().GetNetInterfaces() Select nic.Name).ToList()
         Assert.Equal(names, From item In form.NICComboBox.Items Select form.NICComboBox.GetItemText(item))
         Assert.DoesNotContain("lo", names)
 
