@@ -517,10 +517,6 @@ Public Class mainForm
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        Dim text As String
-        Dim w As Integer
-
-
         ' A return of 0 means no connection. The live speeds and peaks are then zeroed. The
         ' indicator is shown only on a return of exactly 1.
         If InternetGetConnectedState(InternetConnectionIsConfigured, 0) = 0 Then
