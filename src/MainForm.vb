@@ -315,7 +315,7 @@ Public Class mainForm
 
         End Select
 
-        Return Formated.ToString
+        Return Formated
 
     End Function
 
@@ -579,11 +579,11 @@ Public Class mainForm
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim ao = Shell("rundll32.exe shell32.dll,Control_RunDLL inetcpl.cpl,,0", 5)
+        Shell("rundll32.exe shell32.dll,Control_RunDLL inetcpl.cpl,,0", 5)
     End Sub
 
     Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
-        Dim ao = Shell("rundll32.exe shell32.dll,Control_RunDLL inetcpl.cpl,,0", 5)
+        Shell("rundll32.exe shell32.dll,Control_RunDLL inetcpl.cpl,,0", 5)
 
     End Sub
 
